@@ -1,0 +1,391 @@
+Imports Microsoft.Reporting.WinForms
+
+Partial Public Class HomeBudgetUserControl
+    Inherits System.Windows.Forms.UserControl
+
+    Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim counter As Integer = 0
+        Dim dialog As DialogResult
+        ' The date text must convert to a Date, or this line throws before any row is changed.
+        Dim thirdDate As Date = PayAdditonPrincipelDate.Text
+        ' With an empty amount, neither branch runs, but the schedule is still recalculated and
+        ' rebound below.
+        If txtPayAdditionPrinciple.Text <> "" Then
+            '<-- do the additional add principle -->
+            If (chkAllMonths.Checked) Then
+                ' Every month's extra amount is replaced by PayAdditional, not added to. Only a
+                ' Yes answer applies it.
+                dialog = MessageBox.Show("Are you sure, you want to pay " + txtPayAdditionPrinciple.Text + " additional amount for every month?", "Confirm Additional Amount", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                If dialog = Windows.Forms.DialogResult.Yes Then
+                    For Each x As YearOfEstimate In YearOfEstimate
+                        x.AdditionalPrinciple = PayAdditional
+                    Next
+                End If
+                ' The box is cleared whether or not the user confirmed, so the next entry goes to
+                ' a single month by default.
+                chkAllMonths.Checked = False
+            Else
+                ' This loop applies the amount to exactly one row: the first payment on or after
+                ' the chosen date. For example, with payments on 1 Jan and 1 Feb, a date of 15 Jan
+                ' lands on the 1 Feb row.
+                For Each component As YearOfEstimate In YearOfEstimate
+                    ' The counter is the 1-based position of the current row.
+                    ' YearOfEstimate(counter) below reads the row that follows it.
+                    counter = counter + 1
+                    'if the Date is less than the 1st payment date
+                    If thirdDate.Date < component.PaymentDate.Date Then
+                        ' A date before a later row is always caught by the between-payments test
+                        ' on the row before it. So this case only acts on the first row, moving
+                        ' the amount onto the first payment.
+                        If (counter = 1) Then
+                            If (component.AdditionalPrinciple > 0) Then
+
+                                ' A month that already has an extra amount is replaced only when
+                                ' AllFunction.Message() returns True.
+                                Dim result = AllFunction.Message()
+                                If result = True Then
+                                    component.AdditionalPrinciple = PayAdditional
+                                End If
+                            Else
+                                component.AdditionalPrinciple = PayAdditional
+                            End If
+                            ' Stopping here keeps the amount from reaching any later month.
+                            Exit For
+                        End If
+                    ElseIf thirdDate.Date = component.PaymentDate.Date Then
+                        If (component.AdditionalPrinciple > 0) Then
+
+                            Dim result = AllFunction.Message()
+                            If result = True Then
+                                component.AdditionalPrinciple = PayAdditional
+                            End If
+                        Else
+                            component.AdditionalPrinciple = PayAdditional
+                        End If
+                        Exit For
+                    ElseIf thirdDate.Date > component.PaymentDate.Date Then
+                        ' The date falls after this payment and before the next one, so the next
+                        ' payment takes the amount.
+                        If thirdDate.Date < YearOfEstimate(counter).PaymentDate.Date Then
+                            If YearOfEstimate(counter).AdditionalPrinciple > 0 Then
+
+                                Dim result = AllFunction.Message()
+                                If result = True Then
+                                    YearOfEstimate(counter).AdditionalPrinciple = PayAdditional
+                                End If
+                            Else
+                                YearOfEstimate(counter).AdditionalPrinciple = PayAdditional
+                            End If
+                            Exit For
+                        End If
+
+                    End If
+                Next
+
+
+            End If
+        End If
+        ' The recalculation runs on every click, so changed extra amounts flow into the interest
+        ' figures before the grid is rebound.
+        ReCaleMonthOfInterest()
+        txtPayAdditionPrinciple.Text = ""
+        ' Clearing the data source first forces the binding source to reset. Assigning the same
+        ' list again without this does not refresh the grid.
+        YearOfEstimateBindingSource.DataSource = Nothing
+        YearOfEstimateBindingSource.DataSource = YearOfEstimate
+    End Sub
+
+    Private Sub YearOfEstimateDataGridView_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+        If YearOfEstimateDataGridView.Columns(e.ColumnIndex).Name = "AdditionalPrincipleDataGridViewTextBoxColumn" Then
+            ' Empty cells are skipped before the numeric comparison. Months with an extra amount
+            ' above zero are shaded.
+            If Not e.Value Is Nothing Then
+                If e.Value > 0 Then
+                    e.CellStyle.BackColor = Color.LightGreen
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub txtdate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CaleMonthOfInterest()
+    End Sub
+
+    Private Sub txtPayAdditionPrinciple_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Validator.txtClick(txtPayAdditionPrinciple)
+    End Sub
+
+    Private Sub txtPayAdditionPrinciple_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Validator.textBoxKeyPress(txtPayAdditionPrinciple, e)
+    End Sub
+
+    Private Sub txtPayAdditionPrinciple_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Validator.txtLeave(txtPayAdditionPrinciple, PayAdditional)
+    End Sub
+
+    Private Sub txtPayAdditionPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The text box and PayAdditional are kept in step on every edit and again on leaving.
+        ' btnEnter_Click reads only PayAdditional.
+        Validator.TxtChanged(txtPayAdditionPrinciple, PayAdditional)
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If AllFunction.deleteDatagrid(LivingExpenseDatagridview) Then
+            DataChange = True
+        End If
+    End Sub
+
+    Private Sub LivingExpenseDatagridview_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+
+        If TypeOf e.Control Is ComboBox Then
+            Dim comboBox As ComboBox = TryCast(e.Control, ComboBox)
+            ' DropDown style lets the user type a value that is not in the list. CellValidating
+            ' then adds that value to the list.
+            comboBox.DropDownStyle = ComboBoxStyle.DropDown
+        End If
+    End Sub
+
+
+    Private Sub LivingExpenseDatagridview_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+        AllFunction.DataGridViewErrorMessage()
+    End Sub
+
+
+    Private Sub LivingExpenseDatagridview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        AllFunction.DeleteKeyDown(e, LivingExpenseDatagridview)
+    End Sub
+
+    Private Sub YearOfEstimateDataGridView_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        AllFunction.ChangeColor(YearOfEstimateDataGridView, 2)
+    End Sub
+
+    Private Sub comboxDownpayment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        txtLoanToValue.Text = ""
+    End Sub
+#Region "datagird"
+    Private Sub LivingExpenseDatagridview_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+        ' The total is rebuilt from the whole list, so removed rows drop out without separate
+        ' subtraction.
+        TotalLivingExpense = 0
+        For Each list As BuyResidentialExpense In BuyResidentialExpense
+            TotalLivingExpense += list.Amount
+        Next
+        ' The shown expense adds the fixed monthly costs and Principle to the listed expenses. For
+        ' example, 500 + 200 tax + 50 other + 100 insurance + 1,200 gives 2,050.00.
+        txtTotalLivingExpense.Text = FormatNumber(TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle, 2)
+    End Sub
+    Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+
+        If TypeOf DirectCast(sender, DataGridView).EditingControl Is DataGridViewComboBoxEditingControl Then
+            Dim combo As DataGridViewComboBoxEditingControl = TryCast(DirectCast(sender, DataGridView).EditingControl, DataGridViewComboBoxEditingControl)
+            If Not combo Is Nothing Then
+                Dim dgView As DataGridView = combo.EditingControlDataGridView
+                Dim txt = combo.Text
+                ' Typed text that is not yet an item is added to the editing combo and to the
+                ' column's items. This lets the cell accept it instead of raising a data error.
+                If combo.Items.IndexOf(txt) = -1 Then
+                    combo.Items.Add(txt)
+                    Dim column As DataGridViewComboBoxColumn = DirectCast(dgView.Columns(dgView.CurrentCell.ColumnIndex), DataGridViewComboBoxColumn)
+                    If Not column Is Nothing Then
+                        column.Items.Add(txt)
+                    End If
+                End If
+                dgView.CurrentCell.Value = txt
+            End If
+        End If
+    End Sub
+    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        ' Income is summed again from the full list on each change, so edited amounts are never
+        ' counted twice.
+        TotalIncome = 0
+        For Each list As BuyResidentialExpense In IncomeList
+            TotalIncome += list.Amount
+        Next
+        txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
+    End Sub
+    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+        AllFunction.DataGridViewErrorMessage()
+    End Sub
+
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        AllFunction.DeleteKeyDown(e, DataGridView1)
+    End Sub
+
+    Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+        TotalIncome = 0
+        For Each list As BuyResidentialExpense In IncomeList
+            TotalIncome += list.Amount
+        Next
+        txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
+    End Sub
+    '<---delete datagrid-->
+    Private Sub btnDeleteIncome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If AllFunction.deleteDatagrid(DataGridView1) Then
+            DataChange = True
+        End If
+    End Sub
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+        If TypeOf e.Control Is ComboBox Then
+            Dim comboBox As ComboBox = TryCast(e.Control, ComboBox)
+            comboBox.DropDownStyle = ComboBoxStyle.DropDown
+        End If
+    End Sub
+#End Region
+#Region "Print-Preview"
+    Public Sub PPrint()
+        Dim Viewreport As New MReportViewer
+        Preview(Viewreport)
+        ' Preview is filled in before Show, and PrintOnly must be set before Show as well, because
+        ' the viewer reads it during Load and after rendering.
+        Viewreport.PrintOnly = True
+        Viewreport.Show()
+    End Sub
+
+    Public Sub PPreview()
+        Dim Viewreport As New MReportViewer
+        Viewreport.Text = "Home Budget Estimate - Print Preview"
+        Preview(Viewreport)
+        Viewreport.Show()
+    End Sub
+
+    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        previewTabIndex = TabControl2.SelectedIndex
+    End Sub
+
+    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        btnDeleteIncome_Click(sender, e)
+    End Sub
+
+    Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        btnDelete_Click(sender, e)
+    End Sub
+
+    Private Sub btnEnter_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        btnEnter.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
+    End Sub
+
+    Private Sub btnEnter_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Leaving the button restores the first tab page's background colour.
+        btnEnter.BackColor = Me.TabControl2.TabPages(0).BackColor
+    End Sub
+
+    Private Sub btnDeleteIncome_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        btnDeleteIncome.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
+    End Sub
+
+    Private Sub btnDeleteIncome_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        btnDeleteIncome.BackColor = Me.TabControl2.TabPages(0).BackColor
+    End Sub
+
+    Private Sub btnDelete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        btnDelete.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
+    End Sub
+
+    Private Sub btnDelete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        btnDelete.BackColor = Me.TabControl2.TabPages(0).BackColor
+    End Sub
+
+    Private Sub txtMoneyLetOver_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Zero counts as balanced and shows green. Only a negative remainder shows red.
+        If txtMoneyLetOver.Text >= 0 Then
+            txtMoneyLetOver.BackColor = Color.LimeGreen
+        Else
+            txtMoneyLetOver.BackColor = Color.Red
+        End If
+    End Sub
+
+    Private Sub YearOfEstimateDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+        AllFunction.DataGridViewErrorMessage()
+    End Sub
+
+    Private Sub CalculateAll()
+        ' Extra principal lowers only the interest part. For example, a loan of 200,000 with
+        ' 150,000 interest and a 20,000 saving gives 330,000.00 paid and 130,000.00 interest.
+        txtTotalAmountPaidOff.Text = FormatNumber((LoanAmount + interestOnly) - InterestSaving, 2)
+        txtInterestOnly.Text = FormatNumber(interestOnly - InterestSaving, 2)
+    End Sub
+
+    Private Sub TxtPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        calePaymentPerMonth()
+    End Sub
+#End Region
+    Private Sub Preview(ByVal Viewreport As MReportViewer)
+        ' A single-element array is reused, so each SetParameters call below sends one parameter.
+        Dim ReportParameter As ReportParameter() = New ReportParameter(0) {}
+        'For the Expenses
+        Dim taxes, insuranc, other, total As Decimal
+        If txtPropertyTaxPerMonth.Text <> "" Then
+            taxes = CDbl(txtPropertyTaxPerMonth.Text)
+        Else
+            ' Assigning Nothing to a Decimal gives 0, so a blank field adds nothing to the total.
+            taxes = Nothing
+        End If
+        If txtHomeInsPerMonth.Text <> "" Then
+            insuranc = CDbl(txtHomeInsPerMonth.Text)
+        Else
+            insuranc = Nothing
+        End If
+        If txtOtherPerMonth.Text <> "" Then
+            other = CDbl(txtOtherPerMonth.Text)
+        Else
+            other = Nothing
+        End If
+
+        ' The report's Taxes parameter carries the sum of tax, insurance and other. For example,
+        ' 200 + blank + 50 gives 250.
+        total = taxes + insuranc + other
+
+        Dim reportds As ReportDataSource = New ReportDataSource
+        ' The name must match the data set in BudgetIncome.rdlc. Clearing first leaves exactly one
+        ' source with that name.
+        reportds.Name = "YearOfEstimate"
+        reportds.Value = Viewreport.BindingSource
+        Viewreport.ReportViewer1.LocalReport.DataSources.Clear()
+        Viewreport.ReportViewer1.LocalReport.DataSources.Add(reportds)
+        Viewreport.ReportViewer1.LocalReport.ReportEmbeddedResource = "HomeEstimate.BudgetIncome.rdlc"
+        ReportParameter(0) = New ReportParameter("ReportName", "Home Budget Estimate: " + Title)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("StartDate", Me.txtdate.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("PurchasePrice", Me.txtHomeValue.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("DownPayment", Me.txtLoanToValue.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("LoanAmount", Me.txtLoanAmount.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Rate", Me.txtInterestRate.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Years", Me.txtYears.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Months", Me.txtloanTerm.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("MonthlyPayment", Me.txtTotalInEachMonth.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("PaymentPerMonth", Me.TxtPrinciple.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("TotalAmountPaid", Me.txtTotalAmountPaidOff.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("TotalInterestPaid", Me.txtInterestOnly.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("InterestSaving", Me.txtInterestSaving.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("YearsRemain", Me.txtYearSaving.Text + " years " + Me.txtMonthSaving.Text + " months")
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Income", Me.txtTotalNetIncome.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Expenses", Me.txtTotalLivingExpense.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("TotalBalance", Me.txtMoneyLetOver.Text)
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Taxes", CStr(total))
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("TotalIncome", "Monthly Income:")
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+        ReportParameter(0) = New ReportParameter("Balance", "Total Balance:")
+        Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
+
+        ' The rows are bound last. The report renders only when the viewer loads, so the data is
+        ' in place by then.
+        Viewreport.BindingSource.DataSource = Me.YearOfEstimate
+    End Sub
+End Class
