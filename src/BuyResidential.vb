@@ -92,7 +92,8 @@ Public Class BuyResidential
     End Sub
 
     Private Sub NewTab_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewTab.Enter
-        ResNewTab()
+        ' After the tab control has finished selecting this page.
+        BeginInvoke(New MethodInvoker(AddressOf ResNewTab))
 
     End Sub
     Public Sub ResNewTab()
@@ -425,6 +426,7 @@ Public Class BuyResidential
                 userControl(i).txtPropertyTax.Text = Hcalculator.HomeBudgetList(i).txtTaxYear
                 userControl(i).txtHomeInsurance.Text = Hcalculator.HomeBudgetList(i).txtInsurance
                 userControl(i).TxtOther.Text = Hcalculator.HomeBudgetList(i).txtOther
+                userControl(i).txtdate.Value = Hcalculator.HomeBudgetList(i).Date1
 
                 userControl(i).BuyResidentialExpense = Hcalculator.HomeBudgetList(i).ExpenseList
                 userControl(i).IncomeList = Hcalculator.HomeBudgetList(i).IncomeList
@@ -448,6 +450,8 @@ Public Class BuyResidential
     End Sub
 
     Private Sub OpenURL()
+        ' Where no browser can be started the program goes on, and the first run is still recorded.
+        On Error Resume Next
         If My.Settings.FirstTimeOpen = True Then
             System.Diagnostics.Process.Start("http://homesoftware.example/HBCThanks.aspx")
             My.Settings.FirstTimeOpen = False

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class HomeBudgetUserControl
     Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -881,4 +897,89 @@ Partial Class HomeBudgetUserControl
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents BudgetEstimate As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDeleteIncome As System.Windows.Forms.Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtTotalNetIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalInEachMonth As System.Windows.Forms.TextBox
+    Friend WithEvents lbpayment As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtMonthSaving As System.Windows.Forms.TextBox
+    Friend WithEvents btnEnter As System.Windows.Forms.Button
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtYearSaving As System.Windows.Forms.TextBox
+    Friend WithEvents PayAdditonPrincipelDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkAllMonths As System.Windows.Forms.CheckBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtInterestSaving As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayAdditionPrinciple As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtInterestOnly As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalAmountPaidOff As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtOtherPerMonth As System.Windows.Forms.TextBox
+    Friend WithEvents txtHomeInsPerMonth As System.Windows.Forms.TextBox
+    Friend WithEvents txtPropertyTaxPerMonth As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtOther As System.Windows.Forms.TextBox
+    Friend WithEvents txtHomeInsurance As System.Windows.Forms.TextBox
+    Friend WithEvents txtPropertyTax As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents LivingExpenseDatagridview As System.Windows.Forms.DataGridView
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtMorgatePayment As System.Windows.Forms.TextBox
+    Friend WithEvents lbPayment2 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalLivingExpense As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtMoneyLetOver As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents comboxDownpayment As System.Windows.Forms.ComboBox
+    Friend WithEvents txtloanTerm As System.Windows.Forms.TextBox
+    Friend WithEvents txtYears As System.Windows.Forms.TextBox
+    Friend WithEvents txtInterestRate As System.Windows.Forms.TextBox
+    Friend WithEvents txtLoanAmount As System.Windows.Forms.TextBox
+    Friend WithEvents txtLoanToValue As System.Windows.Forms.TextBox
+    Friend WithEvents txtHomeValue As System.Windows.Forms.TextBox
+    Friend WithEvents txtdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TxtPrinciple As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Table As System.Windows.Forms.TabPage
+    Friend WithEvents YearOfEstimateDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents DescriptionDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents AmountDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BuyResidentialExpenseBindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents DescriptionDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents AmountDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BuyResidentialExpenseBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents YearOfEstimateBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MonthDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PaymentDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PrincipleDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InterestAmountDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PaymentIPDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AdditionalPrincipleDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CurrentUnpaidPrincipleDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

@@ -3,7 +3,159 @@ Imports Microsoft.Reporting.WinForms
 Partial Public Class HomeBudgetUserControl
     Inherits System.Windows.Forms.UserControl
 
-    Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ' The sheet's inputs as numbers, as HomeResidentialData keeps them.
+    Public _purchasePrice, _Downpayment, _LoanAmount, _Rate, _Year, _Month, _TaxYear, _Insurance, _other As Decimal
+    Public YearOfEstimate As New List(Of YearOfEstimate)
+    Public BuyResidentialExpense As New List(Of BuyResidentialExpense)
+    Public IncomeList As New List(Of BuyResidentialExpense)
+    Public Title As String
+    Public DataChange As Boolean = False
+    Private PayAdditional, interestOnly, InterestSaving, Principle, TotalLivingExpense, TotalIncome As Decimal
+    Private propertyTaxPerMonth, HomeInsPerMonth, otherPerMonth As Decimal
+    Private previewTabIndex As Integer
+
+    Public Sub New()
+        InitializeComponent()
+        comboxDownpayment.SelectedIndex = 0
+        ConnectGrid()
+    End Sub
+
+    Private ReadOnly Property LoanAmount() As Decimal
+        Get
+            Return _LoanAmount
+        End Get
+    End Property
+
+    ' Binds the grids to this sheet's lists and totals them.
+    Public Sub ConnectGrid()
+        BuyResidentialExpenseBindingSource.DataSource = BuyResidentialExpense
+        BuyResidentialExpenseBindingSource1.DataSource = IncomeList
+        YearOfEstimateBindingSource.DataSource = YearOfEstimate
+        DataGridView1_RowsRemoved(DataGridView1, Nothing)
+        LivingExpenseDatagridview_RowsRemoved(LivingExpenseDatagridview, Nothing)
+    End Sub
+
+#Region "calculations"
+    ' A new schedule from the loan inputs: the loan amount, the term in months and one row a month
+    ' from the start date.
+    Private Sub CaleMonthOfInterest()
+        If comboxDownpayment.Text = "Percent" Then
+            _LoanAmount = _purchasePrice - _purchasePrice * _Downpayment / 100
+        Else
+            _LoanAmount = _purchasePrice - _Downpayment
+        End If
+        _Month = _Year * 12
+        txtLoanAmount.Text = FormatCurrency(_LoanAmount)
+        txtloanTerm.Text = CStr(_Month)
+        YearOfEstimate = New List(Of YearOfEstimate)
+        For month As Integer = 1 To CInt(_Month)
+            YearOfEstimate.Add(New YearOfEstimate(month, txtdate.Value.Date.AddMonths(month), 0, _Rate, 0, 0))
+        Next
+        ReCaleMonthOfInterest()
+        YearOfEstimateBindingSource.DataSource = YearOfEstimate
+    End Sub
+
+    ' Works the schedule through with each month's additional principal: the monthly principal and
+    ' interest, each month's interest, principal and balance, the interest saved against the plain
+    ' schedule and the time left to pay.
+    Public Sub ReCaleMonthOfInterest()
+        Dim monthlyRate As Decimal = _Rate / 1200
+        Dim months As Integer = YearOfEstimate.Count
+        If months = 0 Or _LoanAmount <= 0 Then
+            Principle = 0
+        ElseIf monthlyRate = 0 Then
+            Principle = _LoanAmount / months
+        Else
+            Principle = CDec(_LoanAmount * monthlyRate / (1 - Math.Pow(1 + monthlyRate, -months)))
+        End If
+        interestOnly = Math.Max(Principle * months - _LoanAmount, 0)
+
+        Dim balance As Decimal = _LoanAmount
+        Dim interestPaid As Decimal = 0
+        Dim monthsToPay As Integer = 0
+        For Each row As YearOfEstimate In YearOfEstimate
+            If balance > 0 Then monthsToPay += 1
+            row.InterestRate = _Rate
+            row.InterestAmount = balance * monthlyRate
+            row.Principle = Math.Min(Principle - row.InterestAmount, balance)
+            row.PaymentIP = row.Principle + row.InterestAmount
+            balance -= row.Principle
+            balance -= Math.Min(row.AdditionalPrinciple, balance)
+            row.CurrentUnpaidPrinciple = balance
+            interestPaid += row.InterestAmount
+        Next
+        InterestSaving = Math.Max(interestOnly - interestPaid, 0)
+
+        txtInterestSaving.Text = FormatNumber(InterestSaving, 2)
+        txtYearSaving.Text = CStr(monthsToPay \ 12)
+        txtMonthSaving.Text = CStr(monthsToPay Mod 12)
+        TxtPrinciple.Text = FormatNumber(Principle, 2)
+        CalculateAll()
+    End Sub
+
+    ' The month's house payment: the principal and interest with a twelfth of the yearly tax,
+    ' insurance and other; the monthly expenses include it.
+    Private Sub calePaymentPerMonth()
+        txtMorgatePayment.Text = FormatNumber(Principle, 2)
+        txtTotalInEachMonth.Text = FormatNumber(Principle + propertyTaxPerMonth + HomeInsPerMonth + otherPerMonth, 2)
+        LivingExpenseDatagridview_RowsRemoved(LivingExpenseDatagridview, Nothing)
+    End Sub
+
+    Private Sub txtTotal_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTotalNetIncome.TextChanged, txtTotalLivingExpense.TextChanged
+        txtMoneyLetOver.Text = FormatNumber(TotalIncome - (TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle), 2)
+    End Sub
+
+    Private Sub LivingExpenseDatagridview_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LivingExpenseDatagridview.CellValueChanged
+        LivingExpenseDatagridview_RowsRemoved(sender, Nothing)
+    End Sub
+#End Region
+
+#Region "inputs"
+    Private Sub txtLoan_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHomeValue.TextChanged, txtLoanToValue.TextChanged, txtInterestRate.TextChanged, txtYears.TextChanged
+        Validator.TxtChanged(txtHomeValue, _purchasePrice)
+        Validator.TxtChanged(txtLoanToValue, _Downpayment)
+        Validator.txtInterestChange(txtInterestRate, _Rate)
+        Validator.TxtChanged(txtYears, _Year)
+        CaleMonthOfInterest()
+    End Sub
+
+    Private Sub txtYearlyCost_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPropertyTax.TextChanged, txtHomeInsurance.TextChanged, TxtOther.TextChanged
+        Validator.TxtChanged(txtPropertyTax, _TaxYear)
+        Validator.TxtChanged(txtHomeInsurance, _Insurance)
+        Validator.TxtChanged(TxtOther, _other)
+        propertyTaxPerMonth = _TaxYear / 12
+        HomeInsPerMonth = _Insurance / 12
+        otherPerMonth = _other / 12
+        txtPropertyTaxPerMonth.Text = FormatNumber(propertyTaxPerMonth, 2)
+        txtHomeInsPerMonth.Text = FormatNumber(HomeInsPerMonth, 2)
+        txtOtherPerMonth.Text = FormatNumber(otherPerMonth, 2)
+        calePaymentPerMonth()
+    End Sub
+
+    Private Sub txtAmount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHomeValue.KeyPress, txtLoanToValue.KeyPress, txtInterestRate.KeyPress, txtPropertyTax.KeyPress, txtHomeInsurance.KeyPress, TxtOther.KeyPress
+        Validator.textBoxKeyPress(CType(sender, TextBox), e)
+    End Sub
+
+    Private Sub txtYears_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtYears.KeyPress
+        Validator.IntKeyPress(e)
+    End Sub
+
+    ' Leaving an amount formats it; TextChanged has already taken its value.
+    Private Sub txtAmount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHomeValue.Leave, txtLoanToValue.Leave, txtPropertyTax.Leave, txtHomeInsurance.Leave, TxtOther.Leave
+        Dim amount As Decimal
+        Validator.txtLeave(CType(sender, TextBox), amount)
+    End Sub
+
+    Private Sub txtInterestRate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInterestRate.Leave
+        Validator.txtInterestLeave(txtInterestRate, _Rate)
+    End Sub
+
+    Private Sub txtInput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHomeValue.Click, txtLoanToValue.Click, txtInterestRate.Click, txtYears.Click, txtPropertyTax.Click, txtHomeInsurance.Click, TxtOther.Click
+        Validator.txtClick(CType(sender, TextBox))
+    End Sub
+#End Region
+
+    Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnter.Click
         Dim counter As Integer = 0
         Dim dialog As DialogResult
         ' The date text must convert to a Date, or this line throws before any row is changed.
@@ -95,7 +247,7 @@ Partial Public Class HomeBudgetUserControl
         YearOfEstimateBindingSource.DataSource = YearOfEstimate
     End Sub
 
-    Private Sub YearOfEstimateDataGridView_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub YearOfEstimateDataGridView_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles YearOfEstimateDataGridView.CellFormatting
         If YearOfEstimateDataGridView.Columns(e.ColumnIndex).Name = "AdditionalPrincipleDataGridViewTextBoxColumn" Then
             ' Empty cells are skipped before the numeric comparison. Months with an extra amount
             ' above zero are shaded.
@@ -107,35 +259,35 @@ Partial Public Class HomeBudgetUserControl
         End If
     End Sub
 
-    Private Sub txtdate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtdate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdate.ValueChanged
         CaleMonthOfInterest()
     End Sub
 
-    Private Sub txtPayAdditionPrinciple_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayAdditionPrinciple_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayAdditionPrinciple.Click
         Validator.txtClick(txtPayAdditionPrinciple)
     End Sub
 
-    Private Sub txtPayAdditionPrinciple_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPayAdditionPrinciple_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPayAdditionPrinciple.KeyPress
         Validator.textBoxKeyPress(txtPayAdditionPrinciple, e)
     End Sub
 
-    Private Sub txtPayAdditionPrinciple_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPayAdditionPrinciple_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayAdditionPrinciple.Leave
         Validator.txtLeave(txtPayAdditionPrinciple, PayAdditional)
     End Sub
 
-    Private Sub txtPayAdditionPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPayAdditionPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPayAdditionPrinciple.TextChanged
         ' The text box and PayAdditional are kept in step on every edit and again on leaving.
         ' btnEnter_Click reads only PayAdditional.
         Validator.TxtChanged(txtPayAdditionPrinciple, PayAdditional)
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If AllFunction.deleteDatagrid(LivingExpenseDatagridview) Then
             DataChange = True
         End If
     End Sub
 
-    Private Sub LivingExpenseDatagridview_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub LivingExpenseDatagridview_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles LivingExpenseDatagridview.EditingControlShowing
 
         If TypeOf e.Control Is ComboBox Then
             Dim comboBox As ComboBox = TryCast(e.Control, ComboBox)
@@ -146,24 +298,24 @@ Partial Public Class HomeBudgetUserControl
     End Sub
 
 
-    Private Sub LivingExpenseDatagridview_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub LivingExpenseDatagridview_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles LivingExpenseDatagridview.DataError
         AllFunction.DataGridViewErrorMessage()
     End Sub
 
 
-    Private Sub LivingExpenseDatagridview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub LivingExpenseDatagridview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LivingExpenseDatagridview.KeyDown
         AllFunction.DeleteKeyDown(e, LivingExpenseDatagridview)
     End Sub
 
-    Private Sub YearOfEstimateDataGridView_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub YearOfEstimateDataGridView_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles YearOfEstimateDataGridView.Paint
         AllFunction.ChangeColor(YearOfEstimateDataGridView, 2)
     End Sub
 
-    Private Sub comboxDownpayment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub comboxDownpayment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboxDownpayment.SelectedIndexChanged
         txtLoanToValue.Text = ""
     End Sub
 #Region "datagird"
-    Private Sub LivingExpenseDatagridview_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+    Private Sub LivingExpenseDatagridview_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles LivingExpenseDatagridview.RowsRemoved
         ' The total is rebuilt from the whole list, so removed rows drop out without separate
         ' subtraction.
         TotalLivingExpense = 0
@@ -174,7 +326,7 @@ Partial Public Class HomeBudgetUserControl
         ' example, 500 + 200 tax + 50 other + 100 insurance + 1,200 gives 2,050.00.
         txtTotalLivingExpense.Text = FormatNumber(TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle, 2)
     End Sub
-    Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating, LivingExpenseDatagridview.CellValidating
 
         If TypeOf DirectCast(sender, DataGridView).EditingControl Is DataGridViewComboBoxEditingControl Then
             Dim combo As DataGridViewComboBoxEditingControl = TryCast(DirectCast(sender, DataGridView).EditingControl, DataGridViewComboBoxEditingControl)
@@ -194,7 +346,7 @@ Partial Public Class HomeBudgetUserControl
             End If
         End If
     End Sub
-    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         ' Income is summed again from the full list on each change, so edited amounts are never
         ' counted twice.
         TotalIncome = 0
@@ -203,15 +355,15 @@ Partial Public Class HomeBudgetUserControl
         Next
         txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
     End Sub
-    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         AllFunction.DataGridViewErrorMessage()
     End Sub
 
-    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         AllFunction.DeleteKeyDown(e, DataGridView1)
     End Sub
 
-    Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+    Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         TotalIncome = 0
         For Each list As BuyResidentialExpense In IncomeList
             TotalIncome += list.Amount
@@ -219,12 +371,12 @@ Partial Public Class HomeBudgetUserControl
         txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
     End Sub
     '<---delete datagrid-->
-    Private Sub btnDeleteIncome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteIncome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteIncome.Click
         If AllFunction.deleteDatagrid(DataGridView1) Then
             DataChange = True
         End If
     End Sub
-    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         If TypeOf e.Control Is ComboBox Then
             Dim comboBox As ComboBox = TryCast(e.Control, ComboBox)
             comboBox.DropDownStyle = ComboBoxStyle.DropDown
@@ -248,44 +400,44 @@ Partial Public Class HomeBudgetUserControl
         Viewreport.Show()
     End Sub
 
-    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl2.SelectedIndexChanged
         previewTabIndex = TabControl2.SelectedIndex
     End Sub
 
-    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         btnDeleteIncome_Click(sender, e)
     End Sub
 
-    Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem1.Click
         btnDelete_Click(sender, e)
     End Sub
 
-    Private Sub btnEnter_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnEnter_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEnter.MouseEnter
         btnEnter.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
     End Sub
 
-    Private Sub btnEnter_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnEnter_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEnter.MouseLeave
         ' Leaving the button restores the first tab page's background colour.
         btnEnter.BackColor = Me.TabControl2.TabPages(0).BackColor
     End Sub
 
-    Private Sub btnDeleteIncome_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteIncome_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteIncome.MouseEnter
         btnDeleteIncome.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
     End Sub
 
-    Private Sub btnDeleteIncome_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDeleteIncome_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteIncome.MouseLeave
         btnDeleteIncome.BackColor = Me.TabControl2.TabPages(0).BackColor
     End Sub
 
-    Private Sub btnDelete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.MouseEnter
         btnDelete.BackColor = Color.FromKnownColor(KnownColor.ActiveBorder)
     End Sub
 
-    Private Sub btnDelete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.MouseLeave
         btnDelete.BackColor = Me.TabControl2.TabPages(0).BackColor
     End Sub
 
-    Private Sub txtMoneyLetOver_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMoneyLetOver_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMoneyLetOver.TextChanged
         ' Zero counts as balanced and shows green. Only a negative remainder shows red.
         If txtMoneyLetOver.Text >= 0 Then
             txtMoneyLetOver.BackColor = Color.LimeGreen
@@ -294,7 +446,7 @@ Partial Public Class HomeBudgetUserControl
         End If
     End Sub
 
-    Private Sub YearOfEstimateDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub YearOfEstimateDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles YearOfEstimateDataGridView.DataError
         AllFunction.DataGridViewErrorMessage()
     End Sub
 
@@ -305,7 +457,7 @@ Partial Public Class HomeBudgetUserControl
         txtInterestOnly.Text = FormatNumber(interestOnly - InterestSaving, 2)
     End Sub
 
-    Private Sub TxtPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPrinciple.TextChanged
         calePaymentPerMonth()
     End Sub
 #End Region
