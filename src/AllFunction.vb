@@ -21,8 +21,8 @@ Module AllFunction
     End Sub
 
     ' Removes the selected tab; "New Tab" (the first) is never removed. RemoveIndex is the removed
-    ' sheet's place in the list of sheets. MouseOnTab is False while the selection moves, so the
-    ' "New Tab" page adds a sheet only when none is left.
+    ' sheet's place in the list of sheets. With MouseOnTab False, ResNewTab adds a sheet only when
+    ' none is left.
     Public Function DeleteTab(ByVal TabControl1 As TabControl, ByRef MouseOnTab As Boolean, ByRef RemoveIndex As Integer) As Boolean
         Dim index As Integer = TabControl1.SelectedIndex
         If index < 1 Then
@@ -31,7 +31,10 @@ Module AllFunction
         MouseOnTab = False
         RemoveIndex = index - 1
         TabControl1.TabPages.RemoveAt(index)
-        TabControl1.SelectedIndex = Math.Min(index, TabControl1.TabCount - 1)
+        If TabControl1.TabCount > 1 Then
+            TabControl1.SelectedIndex = Math.Min(index, TabControl1.TabCount - 1)
+        End If
+        CType(TabControl1.FindForm(), BuyResidential).ResNewTab()
         Return True
     End Function
 

@@ -92,8 +92,8 @@ Public Class BuyResidential
     End Sub
 
     Private Sub NewTab_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewTab.Enter
-        ' After the tab control has finished selecting this page.
-        BeginInvoke(New MethodInvoker(AddressOf ResNewTab))
+        ' Once the tab control has finished selecting, and only while "New Tab" is still the page shown.
+        BeginInvoke(New MethodInvoker(Sub() If TabControl1.SelectedTab Is NewTab Then ResNewTab()))
 
     End Sub
     Public Sub ResNewTab()
