@@ -2,7 +2,7 @@ Module AllFunction
 
 #Region "tabs"
     ' Draws one tab of an owner-drawn tab control: its text, the selected tab in bold white on
-    ' blue. The selected tab's place and size are kept for the rename box.
+    ' blue. (The rename box takes the selected tab's place from findRenameLocation.)
     Public Sub tabControl1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs, ByVal TabControl1 As TabControl, ByRef LocationX As Decimal, ByRef LWidth As Decimal, ByRef LHeight As Decimal)
         Dim selected As Boolean = (e.Index = TabControl1.SelectedIndex)
         Using back As New SolidBrush(If(selected, Color.Blue, SystemColors.Control)), _
@@ -10,7 +10,6 @@ Module AllFunction
             e.Graphics.FillRectangle(back, e.Bounds)
             TextRenderer.DrawText(e.Graphics, TabControl1.TabPages(e.Index).Text, tabFont, e.Bounds, If(selected, Color.White, Color.Black))
         End Using
-        If selected Then findRenameLocation(LWidth, LHeight, LocationX, TabControl1)
     End Sub
 
     ' A right click on the tabs opens their menu (Delete, Rename) where the mouse is.
@@ -67,16 +66,14 @@ Module AllFunction
         Return MessageBox.Show("This month already has an additional payment. Do you want to replace it?", "Additional Payment", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
     End Function
 
-    ' Removes the selected rows, never the new-row line; True when a row was removed.
+    ' Removes the selected rows, never the new-row line; True when a row was removed. The rows go
+    ' through the grid's binding source, so they leave the sheet's list as well.
     Public Function deleteDatagrid(ByVal grid As DataGridView) As Boolean
-        Dim deleted As Boolean = False
-        For Each row As DataGridViewRow In grid.SelectedRows
-            If Not row.IsNewRow Then
-                grid.Rows.Remove(row)
-                deleted = True
-            End If
+        Dim items As List(Of Object) = (From row As DataGridViewRow In grid.SelectedRows Where Not row.IsNewRow Select row.DataBoundItem).ToList()
+        For Each item As Object In items
+            CType(grid.DataSource, BindingSource).Remove(item)
         Next
-        Return deleted
+        Return items.Count > 0
     End Function
 
     Public Sub DataGridViewErrorMessage()

@@ -13,15 +13,20 @@ Module Ui
         Loop
     End Sub
 
-    ' Clicks the button with this text on the next box that shows one, as a person answers a modal box.
-    Public Sub Answer(ByVal buttonText As String)
+    ' Clicks the button with this text on the next box that shows one, as a person answers a modal
+    ' box; seen gets the box first.
+    Public Sub Answer(ByVal buttonText As String, Optional ByVal seen As Action(Of Form) = Nothing)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        Dim ticks As Integer = 0
         AddHandler timer.Tick,
             Sub()
+                ticks += 1
+                If ticks > 50 Then timer.Dispose()
                 For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     Dim button = Controls(box).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = buttonText)
                     If button IsNot Nothing Then
                         timer.Dispose()
+                        If seen IsNot Nothing Then seen(box)
                         button.PerformClick()
                         Return
                     End If
@@ -42,6 +47,15 @@ Module Ui
         Return window
     End Function
 
+    ' Grid lines, as a document holds them: description, amount, description, amount...
+    Public Function Lines(ByVal ParamArray items As Object()) As List(Of BuyResidentialExpense)
+        Dim result As New List(Of BuyResidentialExpense)
+        For i As Integer = 0 To items.Length - 1 Step 2
+            result.Add(New BuyResidentialExpense(CStr(items(i)), CDec(items(i + 1))))
+        Next
+        Return result
+    End Function
+
     ' Runs the program as My.Application starts it, with these command-line arguments, on a thread of
     ' its own; inspect sees the main window once it is loaded, then the window is disposed, which
     ' ends the run without the closing prompt.
@@ -52,15 +66,16 @@ Module Ui
                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
                 AddHandler timer.Tick,
                     Sub()
-                        Dim window = Application.OpenForms.OfType(Of BuyResidential)().FirstOrDefault()
+                        Dim window = Application.OpenForms.OfType(Of BuyResidential)().FirstOrDefault(Function(w) Not w.InvokeRequired)
                         If window Is Nothing Then Return
                         timer.Dispose()
                         Try
                             inspect(window)
+                            window.Dispose()
                         Catch ex As Exception
                             failure = ex
+                            Application.ExitThread()
                         End Try
-                        window.Dispose()
                     End Sub
                 timer.Start()
                 Try
