@@ -8,7 +8,6 @@ Partial Public Class HomeBudgetUserControl
     Public YearOfEstimate As New List(Of YearOfEstimate)
     Public BuyResidentialExpense As New List(Of BuyResidentialExpense)
     Public IncomeList As New List(Of BuyResidentialExpense)
-    Public Title As String
     Public DataChange As Boolean = False
     Private PayAdditional, interestOnly, InterestSaving, Principle, TotalLivingExpense, TotalIncome As Decimal
     Private propertyTaxPerMonth, HomeInsPerMonth, otherPerMonth As Decimal
@@ -19,6 +18,16 @@ Partial Public Class HomeBudgetUserControl
         comboxDownpayment.SelectedIndex = 0
         ConnectGrid()
     End Sub
+
+    ' A sheet's title is the text of the tab that holds it.
+    Public Property Title() As String
+        Get
+            Return If(Parent Is Nothing, "", Parent.Text)
+        End Get
+        Set(ByVal value As String)
+            Parent.Text = value
+        End Set
+    End Property
 
     Private ReadOnly Property LoanAmount() As Decimal
         Get

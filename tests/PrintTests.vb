@@ -24,6 +24,7 @@ Public Class PrintTests
         Dim page As String = viewer.ReportViewer1.Controls(0).Text
         viewer.Dispose()
         Assert.Equal("Home Budget Estimate - Print Preview", viewer.Text)
+        Assert.Contains("Report: Home Budget Estimate: Home Budget Estimate1 ", page)
         Assert.Contains("Purchase Price: 250,000.00", page)
         Assert.Contains("Principal and Interest Per Month: 1,199.10", page)
         Assert.Contains("Total Interest Paid: 231,676.38", page)
@@ -41,7 +42,7 @@ Public Class PrintTests
         Finally
             Console.SetOut(screen)
         End Try
-        Assert.Contains("Loan Amount: $200,000.00", printed.ToString())
+        Assert.Single(printed.ToString().Split({vbLf}, StringSplitOptions.None), Function(line) line.TrimEnd() = "Loan Amount: $200,000.00")
         Assert.Contains(String.Join(vbTab, "360", "1/1/2057"), printed.ToString())
     End Sub
 

@@ -30,8 +30,9 @@ Public Class ReportViewer
 
     Public Sub RefreshReport()
         m_Page.Text = m_LocalReport.Render().Replace(vbLf, vbCrLf)
-        ' The real control renders in the background and reports completion later on the UI thread.
-        BeginInvoke(New MethodInvoker(Sub() RaiseEvent RenderingComplete(Me, New RenderingCompleteEventArgs())))
+        ' The real control renders in the background and reports completion later on the UI thread,
+        ' unless it has been closed by then.
+        BeginInvoke(New MethodInvoker(Sub() If Not IsDisposed Then RaiseEvent RenderingComplete(Me, New RenderingCompleteEventArgs())))
     End Sub
 
     Public Sub SetDisplayMode(ByVal mode As DisplayMode)
