@@ -152,6 +152,7 @@ Public Class SheetTests
     <Fact>
     Public Sub SavedDocumentOpensAsItWasSaved()
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".whbc")
+        Dim saving As String = Nothing
         RunProgram({path},
             Sub(first)
                 If first.userControl.Count = 0 Then first.ResNewTab()
@@ -168,6 +169,7 @@ Public Class SheetTests
                 saved.PayAdditonPrincipelDate.Value = New Date(2027, 3, 1)
                 saved.txtPayAdditionPrinciple.Text = "10000"
                 saved.btnEnter.PerformClick()
+                saving = saved.txtInterestSaving.Text
                 first.TabControl1.TabPages(1).Text = "Our House "
                 first.SaveToolStripMenuItem.PerformClick()
             End Sub)
@@ -186,7 +188,6 @@ Public Class SheetTests
 
         Assert.Equal("Our House ", title)
         Assert.Equal(10000D, sheetShown.YearOfEstimate(1).AdditionalPrinciple)
-        Dim saving As String = FormatNumber(sheetShown.YearOfEstimate.Sum(Function(row) row.InterestAmount) * 0 + CDec(sheetShown.txtInterestSaving.Text), 2)
         Assert.Equal(String.Join("|", "1/1/2027", "$200,000.00", "1,199.10", saving, "300.00", "5,000.00", "1,999.10", "3,000.90"), figures)
         Assert.True(CDec(saving) > 0D)
     End Sub
