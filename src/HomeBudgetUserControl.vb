@@ -346,6 +346,7 @@ Partial Public Class HomeBudgetUserControl
                 ' column's items. This lets the cell accept it instead of raising a data error.
                 If combo.Items.IndexOf(txt) = -1 Then
                     combo.Items.Add(txt)
+                    combo.SelectedItem = txt
                     Dim column As DataGridViewComboBoxColumn = DirectCast(dgView.Columns(dgView.CurrentCell.ColumnIndex), DataGridViewComboBoxColumn)
                     If Not column Is Nothing Then
                         column.Items.Add(txt)

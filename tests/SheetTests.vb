@@ -103,6 +103,23 @@ Public Class SheetTests
     End Sub
 
     <Fact>
+    Public Sub ANewDescriptionTypedIntoTheGridIsTakenWithoutAnEntryError()
+        sheet.BuyResidentialExpense = New List(Of BuyResidentialExpense) From {New BuyResidentialExpense()}
+        sheet.ConnectGrid()
+        Dim grid As DataGridView = sheet.LivingExpenseDatagridview
+        Dim entryError As Boolean = False
+        Using Answer("OK", Sub(box) entryError = True)
+            grid.CurrentCell = grid.Rows(0).Cells(0)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "Car"
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+        End Using
+        Assert.False(entryError)
+        Assert.True(DirectCast(grid.Columns(0), DataGridViewComboBoxColumn).Items.Contains("Car"))
+        Assert.Equal("Car", sheet.BuyResidentialExpense(0).Description)
+    End Sub
+
+    <Fact>
     Public Sub AdditionalPaymentBetweenTwoPaymentsLandsOnTheLaterOne()
         EnterLoan("50000")
         sheet.PayAdditonPrincipelDate.Value = New Date(2027, 3, 15)

@@ -14,8 +14,8 @@ Module Ui
     End Sub
 
     ' Clicks the button with this text on the next box that shows one, as a person answers a modal
-    ' box; seen gets the box first.
-    Public Sub Answer(ByVal buttonText As String, Optional ByVal seen As Action(Of Form) = Nothing)
+    ' box; seen gets the box first. Disposing the answer withdraws it.
+    Public Function Answer(ByVal buttonText As String, Optional ByVal seen As Action(Of Form) = Nothing) As IDisposable
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         Dim ticks As Integer = 0
         AddHandler timer.Tick,
@@ -33,7 +33,8 @@ Module Ui
                 Next
             End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
