@@ -104,20 +104,14 @@ Partial Public Class HomeBudgetUserControl
 
     ' The month's house payment: the principal and interest with a twelfth of the yearly tax,
     ' insurance and other; the monthly expenses include it.
-    Private ReadOnly Property HousePayment() As Decimal
-        Get
-            Return Principle + propertyTaxPerMonth + HomeInsPerMonth + otherPerMonth
-        End Get
-    End Property
-
     Private Sub calePaymentPerMonth()
         txtMorgatePayment.Text = FormatNumber(Principle, 2)
-        txtTotalInEachMonth.Text = FormatNumber(HousePayment, 2)
+        txtTotalInEachMonth.Text = FormatNumber(Principle + propertyTaxPerMonth + HomeInsPerMonth + otherPerMonth, 2)
         LivingExpenseDatagridview_RowsRemoved(LivingExpenseDatagridview, Nothing)
     End Sub
 
     Private Sub txtTotal_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTotalNetIncome.TextChanged, txtTotalLivingExpense.TextChanged
-        txtMoneyLetOver.Text = FormatNumber(TotalIncome - (TotalLivingExpense + HousePayment), 2)
+        txtMoneyLetOver.Text = FormatNumber(TotalIncome - (TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle), 2)
     End Sub
 
     Private Sub LivingExpenseDatagridview_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LivingExpenseDatagridview.CellValueChanged
@@ -339,7 +333,7 @@ Partial Public Class HomeBudgetUserControl
         Next
         ' The shown expense adds the fixed monthly costs and Principle to the listed expenses. For
         ' example, 500 + 200 tax + 50 other + 100 insurance + 1,200 gives 2,050.00.
-        txtTotalLivingExpense.Text = FormatNumber(TotalLivingExpense + HousePayment, 2)
+        txtTotalLivingExpense.Text = FormatNumber(TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle, 2)
     End Sub
     Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating, LivingExpenseDatagridview.CellValidating
 
