@@ -309,6 +309,7 @@ Partial Public Class HomeBudgetUserControl
 
     Private Sub LivingExpenseDatagridview_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles LivingExpenseDatagridview.DataError
         AllFunction.DataGridViewErrorMessage()
+        DirectCast(sender, DataGridView).CancelEdit()
     End Sub
 
 
@@ -367,6 +368,7 @@ Partial Public Class HomeBudgetUserControl
     End Sub
     Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         AllFunction.DataGridViewErrorMessage()
+        DirectCast(sender, DataGridView).CancelEdit()
     End Sub
 
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
@@ -458,6 +460,7 @@ Partial Public Class HomeBudgetUserControl
 
     Private Sub YearOfEstimateDataGridView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles YearOfEstimateDataGridView.DataError
         AllFunction.DataGridViewErrorMessage()
+        DirectCast(sender, DataGridView).CancelEdit()
     End Sub
 
     Private Sub CalculateAll()

@@ -120,6 +120,22 @@ Public Class SheetTests
     End Sub
 
     <Fact>
+    Public Sub AMistypedAmountShowsTheEntryErrorOnceAndKeepsTheLastGoodAmount()
+        sheet.BuyResidentialExpense = Lines("Food", 500D)
+        sheet.ConnectGrid()
+        Dim grid As DataGridView = sheet.LivingExpenseDatagridview
+        Dim boxes As Integer = 0
+        Answer("OK", Sub(box) boxes += 1)
+        grid.CurrentCell = grid.Rows(0).Cells(1)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "3o0"
+        grid.CurrentCell = grid.Rows(0).Cells(0)
+        Assert.Equal(1, boxes)
+        Assert.False(grid.IsCurrentCellInEditMode)
+        Assert.Equal(500D, sheet.BuyResidentialExpense(0).Amount)
+    End Sub
+
+    <Fact>
     Public Sub AdditionalPaymentBetweenTwoPaymentsLandsOnTheLaterOne()
         EnterLoan("50000")
         sheet.PayAdditonPrincipelDate.Value = New Date(2027, 3, 15)
