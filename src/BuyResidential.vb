@@ -155,8 +155,12 @@ Public Class BuyResidential
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        ' A cancelled dialog leaves the path empty, so nothing is saved and the open file keeps its path.
+        Dim currentPath As String = sFilePath
+        sFilePath = ""
         OpenSaveDialog()
         SaveAsFiles()
+        If sFilePath = "" Then sFilePath = currentPath
         lbLocation.Text = sFilePath
     End Sub
 
@@ -234,6 +238,8 @@ Public Class BuyResidential
         choice = MessageBox.Show("Do you want to save the changes?", "Loan Calculator", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation)
         If choice = Windows.Forms.DialogResult.Yes Then
             SaveToolStripMenuItem_Click(sender, e)
+            ' A cancelled save dialog saves nothing, so the window stays open.
+            If sFilePath = "" Then e.Cancel = True
         ElseIf choice = Windows.Forms.DialogResult.Cancel Then
             e.Cancel = True
         End If

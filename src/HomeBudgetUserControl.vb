@@ -224,7 +224,7 @@ Partial Public Class HomeBudgetUserControl
                             component.AdditionalPrinciple = PayAdditional
                         End If
                         Exit For
-                    ElseIf thirdDate.Date > component.PaymentDate.Date Then
+                    ElseIf thirdDate.Date > component.PaymentDate.Date AndAlso counter < YearOfEstimate.Count Then
                         ' The date falls after this payment and before the next one, so the next
                         ' payment takes the amount.
                         If thirdDate.Date < YearOfEstimate(counter).PaymentDate.Date Then

@@ -42,6 +42,7 @@ Public Class HomeResidentialData
         _LoanAmount = loanamount
         _Rate = rate
         _Year = year
+        _Month = month
         _Date = date1
         _Choice = choice
         _TaxYear = taxyear

@@ -23,6 +23,7 @@ Public Class MReportViewer
                 Me.ReportViewer1.PrintDialog()
                 Me.Close()
             Catch
+                Me.Close()
             End Try
         End If
     End Sub

@@ -196,7 +196,10 @@ Public Class Validator
                     txtbox.Text = FormatPercent(Percent / 100, 4)
                 End Try
             Else
-                Percent = CDec(txtbox.Text)
+                Try
+                    Percent = CDec(txtbox.Text)
+                Catch
+                End Try
             End If
         End If
 
@@ -219,7 +222,10 @@ Public Class Validator
     Public Shared Sub txtInterestLeave(ByRef txtInterestRate As TextBox, ByRef Percent As Decimal)
         If txtInterestRate.Text.Contains("%") = False And txtInterestRate.Text <> "" And txtInterestRate.Text <> "." Then
 
-            Percent = Convert.ToDecimal(txtInterestRate.Text)
+            Try
+                Percent = Convert.ToDecimal(txtInterestRate.Text)
+            Catch
+            End Try
             txtInterestRate.Text = FormatPercent(Percent / 100, 4)
         End If
         If txtInterestRate.Text = "" Then

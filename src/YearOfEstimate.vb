@@ -17,7 +17,7 @@ Public Class YearOfEstimate
 	Public Sub New(ByVal Month As Integer, ByVal Paymentdate As DateTime, ByVal InterestRate As Decimal, ByVal Principle As Decimal, ByVal balance As Decimal)
 		d_Months = Month
 		d_PaymentDate = Paymentdate
-		d_InterestAmount = InterestRate
+		d_InterestRate = InterestRate
 		d_Principle = Principle
 		d_CurrentUnpaidPrinciple = balance
 	End Sub

@@ -37,6 +37,14 @@ Public Class SheetTests
         Assert.Equal("431,676.38", sheet.txtTotalAmountPaidOff.Text)
         Assert.Equal("231,676.38", sheet.txtInterestOnly.Text)
         Assert.Equal("30", sheet.txtYearSaving.Text)
+
+        ' A rate begun with a point or a minus sign: the last good rate stays, and leaving shows it.
+        sheet.txtInterestRate.Focus()
+        sheet.txtInterestRate.Text = "."
+        sheet.txtInterestRate.Text = "-"
+        sheet.txtYears.Focus()
+        Assert.Equal("6.0000%", sheet.txtInterestRate.Text)
+        Assert.Equal("1,199.10", sheet.TxtPrinciple.Text)
     End Sub
 
     <Fact>
@@ -152,6 +160,12 @@ Public Class SheetTests
         Assert.Equal(FormatNumber(431676.38D - saving, 2), sheet.txtTotalAmountPaidOff.Text)
         Assert.True(CInt(sheet.txtYearSaving.Text) * 12 + CInt(sheet.txtMonthSaving.Text) < 360)
         Assert.Equal("", sheet.txtPayAdditionPrinciple.Text)
+
+        ' A date after the last payment lands on no month.
+        sheet.PayAdditonPrincipelDate.Value = New Date(2057, 6, 1)
+        sheet.txtPayAdditionPrinciple.Text = "500"
+        sheet.btnEnter.PerformClick()
+        Assert.Equal(10000D, sheet.YearOfEstimate.Sum(Function(row) row.AdditionalPrinciple))
     End Sub
 
     <Fact>
@@ -216,13 +230,20 @@ Public Class SheetTests
                 With sheetShown
                     figures = String.Join("|", .txtdate.Value.ToShortDateString(), .txtLoanAmount.Text, .TxtPrinciple.Text, .txtInterestSaving.Text,
                         .txtPropertyTaxPerMonth.Text, .txtTotalNetIncome.Text, .txtTotalLivingExpense.Text, .txtMoneyLetOver.Text)
+                    ' Save As, cancelled, leaves the open file as it was.
+                    .txtPropertyTax.Text = "4800"
                 End With
+                Answer("Cancel")
+                second.SaveAsToolStripMenuItem.PerformClick()
             End Sub)
 
         Assert.Equal("Our House ", title)
         Assert.Equal(10000D, sheetShown.YearOfEstimate(1).AdditionalPrinciple)
         Assert.Equal(String.Join("|", "1/1/2027", "$200,000.00", "1,199.10", saving, "300.00", "5,000.00", "1,999.10", "3,000.90"), figures)
         Assert.True(CDec(saving) > 0D)
+        Dim document As HomeResidentialData = Projectserializer.Deserialize(path).HomeBudgetList(0)
+        Assert.Equal(360D, document.Month)
+        Assert.Equal(3600D, document.TaxYear)
     End Sub
 
     <Fact>
@@ -231,6 +252,14 @@ Public Class SheetTests
         window.Close()
         Assert.False(window.IsDisposed)
         Assert.True(window.Visible)
+
+        ' Yes, then cancelling the save dialog of a document never saved: nothing is saved, so the window stays too.
+        RunProgram({},
+            Sub(unsaved)
+                Answer("Yes", Sub(box) Answer("Cancel"))
+                unsaved.Close()
+                Assert.False(unsaved.IsDisposed)
+            End Sub)
     End Sub
 
 End Class
