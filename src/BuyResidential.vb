@@ -438,7 +438,7 @@ Public Class BuyResidential
                 userControl(i).IncomeList = Hcalculator.HomeBudgetList(i).IncomeList
                 userControl(i).YearOfEstimate = Hcalculator.HomeBudgetList(i).YearOfEstimate
                 If Hcalculator.HomeBudgetList(i).Year > 0 Then
-                    userControl(i).ReCaleMonthOfInterest()
+                    userControl(i).RecalculateMonthOfInterest()
                 End If
                 userControl(i).ConnectGrid()
 

@@ -18,12 +18,12 @@
         d_Decriptions = Des
     End Sub
     ''' <summary>
-    ''' The bedroom count arrives as an Integer but is kept as text, so BadroomUnit returns e.g.
+    ''' The bedroom count arrives as an Integer but is kept as text, so BedroomUnit returns e.g.
     ''' "3". Total is stored as passed, not derived from quantity and amount.
     ''' </summary>
-    Public Sub New(ByVal BadroomUnit As Integer, ByVal QuanlityUnit As Integer, ByVal Amount As Decimal, ByVal Total As Decimal)
-        d_BadroomUnit = CStr(BadroomUnit)
-        d_QuanlityUnit = QuanlityUnit
+    Public Sub New(ByVal BedroomUnit As Integer, ByVal QuantityUnit As Integer, ByVal Amount As Decimal, ByVal Total As Decimal)
+        d_BadroomUnit = CStr(BedroomUnit)
+        d_QuanlityUnit = QuantityUnit
         d_Amount = Amount
         d_TotalAmount = Total
     End Sub
@@ -51,7 +51,7 @@
             d_TotalAmount = value
         End Set
     End Property
-    Public Property BadroomUnit() As String
+    Public Property BedroomUnit() As String
         Get
             Return d_BadroomUnit
         End Get
@@ -59,7 +59,7 @@
             d_BadroomUnit = value
         End Set
     End Property
-    Public Property QuanlityUnit() As Integer
+    Public Property QuantityUnit() As Integer
         Get
             Return d_QuanlityUnit
         End Get

@@ -49,7 +49,7 @@ Partial Class HomeBudgetUserControl
         Me.btnEnter = New System.Windows.Forms.Button()
         Me.Label23 = New System.Windows.Forms.Label()
         Me.txtYearSaving = New System.Windows.Forms.TextBox()
-        Me.PayAdditonPrincipelDate = New System.Windows.Forms.DateTimePicker()
+        Me.PayAdditionPrincipleDate = New System.Windows.Forms.DateTimePicker()
         Me.chkAllMonths = New System.Windows.Forms.CheckBox()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
@@ -76,11 +76,11 @@ Partial Class HomeBudgetUserControl
         Me.LivingExpenseDatagridview = New System.Windows.Forms.DataGridView()
         Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.DeleteToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.txtMorgatePayment = New System.Windows.Forms.TextBox()
+        Me.txtMortgagePayment = New System.Windows.Forms.TextBox()
         Me.lbPayment2 = New System.Windows.Forms.Label()
         Me.txtTotalLivingExpense = New System.Windows.Forms.TextBox()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.txtMoneyLetOver = New System.Windows.Forms.TextBox()
+        Me.txtMoneyLeftOver = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.comboxDownpayment = New System.Windows.Forms.ComboBox()
@@ -155,7 +155,7 @@ Partial Class HomeBudgetUserControl
         Me.BudgetEstimate.Controls.Add(Me.GroupBox6)
         Me.BudgetEstimate.Controls.Add(Me.GroupBox3)
         Me.BudgetEstimate.Controls.Add(Me.GroupBox2)
-        Me.BudgetEstimate.Controls.Add(Me.txtMoneyLetOver)
+        Me.BudgetEstimate.Controls.Add(Me.txtMoneyLeftOver)
         Me.BudgetEstimate.Controls.Add(Me.Label17)
         Me.BudgetEstimate.Controls.Add(Me.GroupBox1)
         Me.BudgetEstimate.Location = New System.Drawing.Point(4, 25)
@@ -251,7 +251,7 @@ Partial Class HomeBudgetUserControl
         Me.GroupBox6.Controls.Add(Me.btnEnter)
         Me.GroupBox6.Controls.Add(Me.Label23)
         Me.GroupBox6.Controls.Add(Me.txtYearSaving)
-        Me.GroupBox6.Controls.Add(Me.PayAdditonPrincipelDate)
+        Me.GroupBox6.Controls.Add(Me.PayAdditionPrincipleDate)
         Me.GroupBox6.Controls.Add(Me.chkAllMonths)
         Me.GroupBox6.Controls.Add(Me.Label15)
         Me.GroupBox6.Controls.Add(Me.Label14)
@@ -312,12 +312,12 @@ Partial Class HomeBudgetUserControl
         Me.txtYearSaving.Size = New System.Drawing.Size(45, 20)
         Me.txtYearSaving.TabIndex = 55
         Me.txtYearSaving.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        'PayAdditonPrincipelDate
-        Me.PayAdditonPrincipelDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.PayAdditonPrincipelDate.Location = New System.Drawing.Point(113, 13)
-        Me.PayAdditonPrincipelDate.Name = "PayAdditonPrincipelDate"
-        Me.PayAdditonPrincipelDate.Size = New System.Drawing.Size(112, 20)
-        Me.PayAdditonPrincipelDate.TabIndex = 54
+        'PayAdditionPrincipleDate
+        Me.PayAdditionPrincipleDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.PayAdditionPrincipleDate.Location = New System.Drawing.Point(113, 13)
+        Me.PayAdditionPrincipleDate.Name = "PayAdditionPrincipleDate"
+        Me.PayAdditionPrincipleDate.Size = New System.Drawing.Size(112, 20)
+        Me.PayAdditionPrincipleDate.TabIndex = 54
         'chkAllMonths
         Me.chkAllMonths.AutoSize = True
         Me.chkAllMonths.Location = New System.Drawing.Point(351, 15)
@@ -490,7 +490,7 @@ Partial Class HomeBudgetUserControl
         'GroupBox2
         Me.GroupBox2.Controls.Add(Me.btnDelete)
         Me.GroupBox2.Controls.Add(Me.LivingExpenseDatagridview)
-        Me.GroupBox2.Controls.Add(Me.txtMorgatePayment)
+        Me.GroupBox2.Controls.Add(Me.txtMortgagePayment)
         Me.GroupBox2.Controls.Add(Me.lbPayment2)
         Me.GroupBox2.Controls.Add(Me.txtTotalLivingExpense)
         Me.GroupBox2.Controls.Add(Me.Label16)
@@ -535,15 +535,15 @@ Partial Class HomeBudgetUserControl
         Me.DeleteToolStripMenuItem1.Name = "DeleteToolStripMenuItem1"
         Me.DeleteToolStripMenuItem1.Size = New System.Drawing.Size(107, 22)
         Me.DeleteToolStripMenuItem1.Text = "Delete"
-        'txtMorgatePayment
-        Me.txtMorgatePayment.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.txtMorgatePayment.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtMorgatePayment.Location = New System.Drawing.Point(345, 12)
-        Me.txtMorgatePayment.Name = "txtMorgatePayment"
-        Me.txtMorgatePayment.ReadOnly = True
-        Me.txtMorgatePayment.Size = New System.Drawing.Size(116, 20)
-        Me.txtMorgatePayment.TabIndex = 2
-        Me.txtMorgatePayment.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'txtMortgagePayment
+        Me.txtMortgagePayment.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Me.txtMortgagePayment.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtMortgagePayment.Location = New System.Drawing.Point(345, 12)
+        Me.txtMortgagePayment.Name = "txtMortgagePayment"
+        Me.txtMortgagePayment.ReadOnly = True
+        Me.txtMortgagePayment.Size = New System.Drawing.Size(116, 20)
+        Me.txtMortgagePayment.TabIndex = 2
+        Me.txtMortgagePayment.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         'lbPayment2
         Me.lbPayment2.AutoSize = True
         Me.lbPayment2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -571,15 +571,15 @@ Partial Class HomeBudgetUserControl
         Me.Label16.Size = New System.Drawing.Size(142, 13)
         Me.Label16.TabIndex = 30
         Me.Label16.Text = "Total Monthly Expenses"
-        'txtMoneyLetOver
-        Me.txtMoneyLetOver.BackColor = System.Drawing.Color.LimeGreen
-        Me.txtMoneyLetOver.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtMoneyLetOver.Location = New System.Drawing.Point(805, 548)
-        Me.txtMoneyLetOver.Name = "txtMoneyLetOver"
-        Me.txtMoneyLetOver.ReadOnly = True
-        Me.txtMoneyLetOver.Size = New System.Drawing.Size(116, 20)
-        Me.txtMoneyLetOver.TabIndex = 33
-        Me.txtMoneyLetOver.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'txtMoneyLeftOver
+        Me.txtMoneyLeftOver.BackColor = System.Drawing.Color.LimeGreen
+        Me.txtMoneyLeftOver.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtMoneyLeftOver.Location = New System.Drawing.Point(805, 548)
+        Me.txtMoneyLeftOver.Name = "txtMoneyLeftOver"
+        Me.txtMoneyLeftOver.ReadOnly = True
+        Me.txtMoneyLeftOver.Size = New System.Drawing.Size(116, 20)
+        Me.txtMoneyLeftOver.TabIndex = 33
+        Me.txtMoneyLeftOver.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         'Label17
         Me.Label17.AutoSize = True
         Me.Label17.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -915,7 +915,7 @@ Partial Class HomeBudgetUserControl
     Friend WithEvents btnEnter As System.Windows.Forms.Button
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents txtYearSaving As System.Windows.Forms.TextBox
-    Friend WithEvents PayAdditonPrincipelDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PayAdditionPrincipleDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents chkAllMonths As System.Windows.Forms.CheckBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
@@ -942,11 +942,11 @@ Partial Class HomeBudgetUserControl
     Friend WithEvents LivingExpenseDatagridview As System.Windows.Forms.DataGridView
     Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents DeleteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents txtMorgatePayment As System.Windows.Forms.TextBox
+    Friend WithEvents txtMortgagePayment As System.Windows.Forms.TextBox
     Friend WithEvents lbPayment2 As System.Windows.Forms.Label
     Friend WithEvents txtTotalLivingExpense As System.Windows.Forms.TextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents txtMoneyLetOver As System.Windows.Forms.TextBox
+    Friend WithEvents txtMoneyLeftOver As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents comboxDownpayment As System.Windows.Forms.ComboBox

@@ -47,7 +47,7 @@ Partial Public Class HomeBudgetUserControl
 #Region "calculations"
     ' A new schedule from the loan inputs: the loan amount, the term in months and one row a month
     ' from the start date.
-    Private Sub CaleMonthOfInterest()
+    Private Sub CalculateMonthOfInterest()
         If comboxDownpayment.Text = "Percent" Then
             _LoanAmount = _purchasePrice - _purchasePrice * _Downpayment / 100
         Else
@@ -60,14 +60,14 @@ Partial Public Class HomeBudgetUserControl
         For month As Integer = 1 To CInt(_Month)
             YearOfEstimate.Add(New YearOfEstimate(month, txtdate.Value.Date.AddMonths(month), 0, _Rate, 0, 0))
         Next
-        ReCaleMonthOfInterest()
+        RecalculateMonthOfInterest()
         YearOfEstimateBindingSource.DataSource = YearOfEstimate
     End Sub
 
     ' Works the schedule through with each month's additional principal: the monthly principal and
     ' interest, each month's interest, principal and balance, the interest saved against the plain
     ' schedule and the time left to pay.
-    Public Sub ReCaleMonthOfInterest()
+    Public Sub RecalculateMonthOfInterest()
         Dim monthlyRate As Decimal = _Rate / 1200
         Dim months As Integer = YearOfEstimate.Count
         If months = 0 Or _LoanAmount <= 0 Then
@@ -104,14 +104,14 @@ Partial Public Class HomeBudgetUserControl
 
     ' The month's house payment: the principal and interest with a twelfth of the yearly tax,
     ' insurance and other; the monthly expenses include it.
-    Private Sub calePaymentPerMonth()
-        txtMorgatePayment.Text = FormatNumber(Principle, 2)
+    Private Sub CalculatePaymentPerMonth()
+        txtMortgagePayment.Text = FormatNumber(Principle, 2)
         txtTotalInEachMonth.Text = FormatNumber(Principle + propertyTaxPerMonth + HomeInsPerMonth + otherPerMonth, 2)
         LivingExpenseDatagridview_RowsRemoved(LivingExpenseDatagridview, Nothing)
     End Sub
 
     Private Sub txtTotal_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTotalNetIncome.TextChanged, txtTotalLivingExpense.TextChanged
-        txtMoneyLetOver.Text = FormatNumber(TotalIncome - (TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle), 2)
+        txtMoneyLeftOver.Text = FormatNumber(TotalIncome - (TotalLivingExpense + propertyTaxPerMonth + otherPerMonth + HomeInsPerMonth + Principle), 2)
     End Sub
 
     Private Sub LivingExpenseDatagridview_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LivingExpenseDatagridview.CellValueChanged
@@ -125,7 +125,7 @@ Partial Public Class HomeBudgetUserControl
         Validator.TxtChanged(txtLoanToValue, _Downpayment)
         Validator.txtInterestChange(txtInterestRate, _Rate)
         Validator.TxtChanged(txtYears, _Year)
-        CaleMonthOfInterest()
+        CalculateMonthOfInterest()
     End Sub
 
     Private Sub txtYearlyCost_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPropertyTax.TextChanged, txtHomeInsurance.TextChanged, TxtOther.TextChanged
@@ -138,7 +138,7 @@ Partial Public Class HomeBudgetUserControl
         txtPropertyTaxPerMonth.Text = FormatNumber(propertyTaxPerMonth, 2)
         txtHomeInsPerMonth.Text = FormatNumber(HomeInsPerMonth, 2)
         txtOtherPerMonth.Text = FormatNumber(otherPerMonth, 2)
-        calePaymentPerMonth()
+        CalculatePaymentPerMonth()
     End Sub
 
     Private Sub txtAmount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHomeValue.KeyPress, txtLoanToValue.KeyPress, txtInterestRate.KeyPress, txtPropertyTax.KeyPress, txtHomeInsurance.KeyPress, TxtOther.KeyPress
@@ -168,7 +168,7 @@ Partial Public Class HomeBudgetUserControl
         Dim counter As Integer = 0
         Dim dialog As DialogResult
         ' The date text must convert to a Date, or this line throws before any row is changed.
-        Dim thirdDate As Date = PayAdditonPrincipelDate.Text
+        Dim thirdDate As Date = PayAdditionPrincipleDate.Text
         ' With an empty amount, neither branch runs, but the schedule is still recalculated and
         ' rebound below.
         If txtPayAdditionPrinciple.Text <> "" Then
@@ -248,7 +248,7 @@ Partial Public Class HomeBudgetUserControl
         End If
         ' The recalculation runs on every click, so changed extra amounts flow into the interest
         ' figures before the grid is rebound.
-        ReCaleMonthOfInterest()
+        RecalculateMonthOfInterest()
         txtPayAdditionPrinciple.Text = ""
         ' Clearing the data source first forces the binding source to reset. Assigning the same
         ' list again without this does not refresh the grid.
@@ -269,7 +269,7 @@ Partial Public Class HomeBudgetUserControl
     End Sub
 
     Private Sub txtdate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdate.ValueChanged
-        CaleMonthOfInterest()
+        CalculateMonthOfInterest()
     End Sub
 
     Private Sub txtPayAdditionPrinciple_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPayAdditionPrinciple.Click
@@ -449,12 +449,12 @@ Partial Public Class HomeBudgetUserControl
         btnDelete.BackColor = Me.TabControl2.TabPages(0).BackColor
     End Sub
 
-    Private Sub txtMoneyLetOver_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMoneyLetOver.TextChanged
+    Private Sub txtMoneyLetOver_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMoneyLeftOver.TextChanged
         ' Zero counts as balanced and shows green. Only a negative remainder shows red.
-        If txtMoneyLetOver.Text >= 0 Then
-            txtMoneyLetOver.BackColor = Color.LimeGreen
+        If txtMoneyLeftOver.Text >= 0 Then
+            txtMoneyLeftOver.BackColor = Color.LimeGreen
         Else
-            txtMoneyLetOver.BackColor = Color.Red
+            txtMoneyLeftOver.BackColor = Color.Red
         End If
     End Sub
 
@@ -471,14 +471,14 @@ Partial Public Class HomeBudgetUserControl
     End Sub
 
     Private Sub TxtPrinciple_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPrinciple.TextChanged
-        calePaymentPerMonth()
+        CalculatePaymentPerMonth()
     End Sub
 #End Region
     Private Sub Preview(ByVal Viewreport As MReportViewer)
         ' A single-element array is reused, so each SetParameters call below sends one parameter.
         Dim ReportParameter As ReportParameter() = New ReportParameter(0) {}
         'For the Expenses
-        Dim taxes, insuranc, other, total As Decimal
+        Dim taxes, insurance, other, total As Decimal
         If txtPropertyTaxPerMonth.Text <> "" Then
             taxes = CDbl(txtPropertyTaxPerMonth.Text)
         Else
@@ -486,9 +486,9 @@ Partial Public Class HomeBudgetUserControl
             taxes = Nothing
         End If
         If txtHomeInsPerMonth.Text <> "" Then
-            insuranc = CDbl(txtHomeInsPerMonth.Text)
+            insurance = CDbl(txtHomeInsPerMonth.Text)
         Else
-            insuranc = Nothing
+            insurance = Nothing
         End If
         If txtOtherPerMonth.Text <> "" Then
             other = CDbl(txtOtherPerMonth.Text)
@@ -498,7 +498,7 @@ Partial Public Class HomeBudgetUserControl
 
         ' The report's Taxes parameter carries the sum of tax, insurance and other. For example,
         ' 200 + blank + 50 gives 250.
-        total = taxes + insuranc + other
+        total = taxes + insurance + other
 
         Dim reportds As ReportDataSource = New ReportDataSource
         ' The name must match the data set in BudgetIncome.rdlc. Clearing first leaves exactly one
@@ -540,7 +540,7 @@ Partial Public Class HomeBudgetUserControl
         Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
         ReportParameter(0) = New ReportParameter("Expenses", Me.txtTotalLivingExpense.Text)
         Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
-        ReportParameter(0) = New ReportParameter("TotalBalance", Me.txtMoneyLetOver.Text)
+        ReportParameter(0) = New ReportParameter("TotalBalance", Me.txtMoneyLeftOver.Text)
         Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)
         ReportParameter(0) = New ReportParameter("Taxes", CStr(total))
         Viewreport.ReportViewer1.LocalReport.SetParameters(ReportParameter)

@@ -93,21 +93,21 @@ Public Class SheetTests
         sheet.IncomeList = Lines("My Income", 2149.1D)
         sheet.BuyResidentialExpense = Lines("Food Expenses", 500D)
         sheet.ConnectGrid()
-        Assert.Equal("1,199.10", sheet.txtMorgatePayment.Text)
+        Assert.Equal("1,199.10", sheet.txtMortgagePayment.Text)
         Assert.Equal("2,149.10", sheet.txtTotalLivingExpense.Text)
-        Assert.Equal("0.00", sheet.txtMoneyLetOver.Text)
-        Assert.Equal(Color.LimeGreen, sheet.txtMoneyLetOver.BackColor)
+        Assert.Equal("0.00", sheet.txtMoneyLeftOver.Text)
+        Assert.Equal(Color.LimeGreen, sheet.txtMoneyLeftOver.BackColor)
 
         sheet.LivingExpenseDatagridview.Rows(0).Cells(1).Value = 500.01D
-        Assert.Equal("-0.01", sheet.txtMoneyLetOver.Text)
-        Assert.Equal(Color.Red, sheet.txtMoneyLetOver.BackColor)
+        Assert.Equal("-0.01", sheet.txtMoneyLeftOver.Text)
+        Assert.Equal(Color.Red, sheet.txtMoneyLeftOver.BackColor)
 
         sheet.LivingExpenseDatagridview.ClearSelection()
         sheet.LivingExpenseDatagridview.Rows(0).Selected = True
         sheet.DeleteToolStripMenuItem1.PerformClick()
         Assert.Equal("1,649.10", sheet.txtTotalLivingExpense.Text)
-        Assert.Equal("500.00", sheet.txtMoneyLetOver.Text)
-        Assert.Equal(Color.LimeGreen, sheet.txtMoneyLetOver.BackColor)
+        Assert.Equal("500.00", sheet.txtMoneyLeftOver.Text)
+        Assert.Equal(Color.LimeGreen, sheet.txtMoneyLeftOver.BackColor)
     End Sub
 
     <Fact>
@@ -146,7 +146,7 @@ Public Class SheetTests
     <Fact>
     Public Sub AdditionalPaymentBetweenTwoPaymentsLandsOnTheLaterOne()
         EnterLoan("50000")
-        sheet.PayAdditonPrincipelDate.Value = New Date(2027, 3, 15)
+        sheet.PayAdditionPrincipleDate.Value = New Date(2027, 3, 15)
         sheet.txtPayAdditionPrinciple.Text = "10000"
         sheet.btnEnter.PerformClick()
 
@@ -162,7 +162,7 @@ Public Class SheetTests
         Assert.Equal("", sheet.txtPayAdditionPrinciple.Text)
 
         ' A date after the last payment lands on no month.
-        sheet.PayAdditonPrincipelDate.Value = New Date(2057, 6, 1)
+        sheet.PayAdditionPrincipleDate.Value = New Date(2057, 6, 1)
         sheet.txtPayAdditionPrinciple.Text = "500"
         sheet.btnEnter.PerformClick()
         Assert.Equal(10000D, sheet.YearOfEstimate.Sum(Function(row) row.AdditionalPrinciple))
@@ -183,7 +183,7 @@ Public Class SheetTests
     <Fact>
     Public Sub AMonthsAdditionalPaymentIsReplacedOnlyWhenTheAnswerIsYes()
         EnterLoan("50000")
-        sheet.PayAdditonPrincipelDate.Value = New Date(2027, 2, 1)
+        sheet.PayAdditionPrincipleDate.Value = New Date(2027, 2, 1)
         sheet.txtPayAdditionPrinciple.Text = "500"
         sheet.btnEnter.PerformClick()
         sheet.txtPayAdditionPrinciple.Text = "700"
@@ -213,7 +213,7 @@ Public Class SheetTests
                 saved.IncomeList = Lines("My Income", 5000D)
                 saved.BuyResidentialExpense = Lines("Food Expenses", 500D)
                 saved.ConnectGrid()
-                saved.PayAdditonPrincipelDate.Value = New Date(2027, 3, 1)
+                saved.PayAdditionPrincipleDate.Value = New Date(2027, 3, 1)
                 saved.txtPayAdditionPrinciple.Text = "10000"
                 saved.btnEnter.PerformClick()
                 saving = saved.txtInterestSaving.Text
@@ -229,7 +229,7 @@ Public Class SheetTests
                 sheetShown = second.userControl(0)
                 With sheetShown
                     figures = String.Join("|", .txtdate.Value.ToShortDateString(), .txtLoanAmount.Text, .TxtPrinciple.Text, .txtInterestSaving.Text,
-                        .txtPropertyTaxPerMonth.Text, .txtTotalNetIncome.Text, .txtTotalLivingExpense.Text, .txtMoneyLetOver.Text)
+                        .txtPropertyTaxPerMonth.Text, .txtTotalNetIncome.Text, .txtTotalLivingExpense.Text, .txtMoneyLeftOver.Text)
                     ' Save As, cancelled, leaves the open file as it was.
                     .txtPropertyTax.Text = "4800"
                 End With
