@@ -19,7 +19,7 @@ Public Class BuyResidential
     Dim FindNewTabPosition As Boolean = False
 
     Dim startpoint As Decimal
-    Dim HECalculator As List(Of HomeResidentialData) = New List(Of HomeResidentialData)
+    Dim savedSheets As List(Of HomeResidentialData) = New List(Of HomeResidentialData)
     Dim sFilePath As String
     Dim NewFileLocation As String
     Dim OpenNewdata As Boolean
@@ -180,9 +180,9 @@ Public Class BuyResidential
         Dim i As Integer
 
         Dim DownPayment As String
-        Dim HECalculator1 As HomeResidentialData
+        Dim savedSheet As HomeResidentialData
         For i = 0 To userControl.Count - 1
-            HECalculator1 = New HomeResidentialData
+            savedSheet = New HomeResidentialData
 
             If userControl(i).comboxDownpayment.Text = "Amount" Then
                 DownPayment = "Amount"
@@ -190,25 +190,25 @@ Public Class BuyResidential
                 DownPayment = "Percent"
             End If
 
-            HECalculator1 = New HomeResidentialData(userControl(i)._purchasePrice, _
+            savedSheet = New HomeResidentialData(userControl(i)._purchasePrice, _
             userControl(i)._Downpayment, userControl(i)._LoanAmount, _
             userControl(i)._Rate, userControl(i)._Year, userControl(i)._Month, _
             CDate(userControl(i).txtdate.Text), DownPayment, userControl(i)._TaxYear, userControl(i)._Insurance, CStr(userControl(i)._other), _
                      TabControl1.TabPages(i + 1).Text)
-            HECalculator1.YearOfEstimate = userControl(i).YearOfEstimate
-            HECalculator1.ExpenseList = userControl(i).BuyResidentialExpense
-            HECalculator1.IncomeList = userControl(i).IncomeList
+            savedSheet.YearOfEstimate = userControl(i).YearOfEstimate
+            savedSheet.ExpenseList = userControl(i).BuyResidentialExpense
+            savedSheet.IncomeList = userControl(i).IncomeList
 
-            HECalculator1.txtPurchase = userControl(i).txtHomeValue.Text
-            HECalculator1.txtDownpayment = userControl(i).txtLoanToValue.Text
-            HECalculator1.txtRate = userControl(i).txtInterestRate.Text
-            HECalculator1.txtYear = userControl(i).txtYears.Text
-            HECalculator1.txtTaxYear = userControl(i).txtPropertyTax.Text
-            HECalculator1.txtInsurance = userControl(i).txtHomeInsurance.Text
-            HECalculator1.txtOther = userControl(i).TxtOther.Text
-            HECalculator.Add(HECalculator1)
+            savedSheet.txtPurchase = userControl(i).txtHomeValue.Text
+            savedSheet.txtDownpayment = userControl(i).txtLoanToValue.Text
+            savedSheet.txtRate = userControl(i).txtInterestRate.Text
+            savedSheet.txtYear = userControl(i).txtYears.Text
+            savedSheet.txtTaxYear = userControl(i).txtPropertyTax.Text
+            savedSheet.txtInsurance = userControl(i).txtHomeInsurance.Text
+            savedSheet.txtOther = userControl(i).TxtOther.Text
+            savedSheets.Add(savedSheet)
         Next
-        Hcalculator.HomeBudgetList = HECalculator
+        Hcalculator.HomeBudgetList = savedSheets
         Projectserializer.Serialize(sFilePath, Hcalculator)
 
     End Sub
@@ -351,7 +351,7 @@ Public Class BuyResidential
         Hcalculator = Projectserializer.Deserialize(sFilePath)
 
     End Sub
-    Private Sub openfunction()
+    Private Sub OpenInNewWindow()
         OpenNewdata = True
         NewFileLocation = ""
         OpenOpenDialog()
@@ -374,7 +374,7 @@ Public Class BuyResidential
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         If sFilePath <> "" Or DataChange = True Then
-            openfunction()
+            OpenInNewWindow()
 
         Else
             OpenOpenDialog()

@@ -168,7 +168,7 @@ Partial Public Class HomeBudgetUserControl
         Dim counter As Integer = 0
         Dim dialog As DialogResult
         ' The date text must convert to a Date, or this line throws before any row is changed.
-        Dim thirdDate As Date = PayAdditionPrincipleDate.Text
+        Dim chosenDate As Date = PayAdditionPrincipleDate.Text
         ' With an empty amount, neither branch runs, but the schedule is still recalculated and
         ' rebound below.
         If txtPayAdditionPrinciple.Text <> "" Then
@@ -189,45 +189,45 @@ Partial Public Class HomeBudgetUserControl
                 ' This loop applies the amount to exactly one row: the first payment on or after
                 ' the chosen date. For example, with payments on 1 Jan and 1 Feb, a date of 15 Jan
                 ' lands on the 1 Feb row.
-                For Each component As YearOfEstimate In YearOfEstimate
+                For Each row As YearOfEstimate In YearOfEstimate
                     ' The counter is the 1-based position of the current row.
                     ' YearOfEstimate(counter) below reads the row that follows it.
                     counter = counter + 1
                     'if the Date is less than the 1st payment date
-                    If thirdDate.Date < component.PaymentDate.Date Then
+                    If chosenDate.Date < row.PaymentDate.Date Then
                         ' A date before a later row is always caught by the between-payments test
                         ' on the row before it. So this case only acts on the first row, moving
                         ' the amount onto the first payment.
                         If (counter = 1) Then
-                            If (component.AdditionalPrinciple > 0) Then
+                            If (row.AdditionalPrinciple > 0) Then
 
                                 ' A month that already has an extra amount is replaced only when
                                 ' AllFunction.Message() returns True.
                                 Dim result = AllFunction.Message()
                                 If result = True Then
-                                    component.AdditionalPrinciple = PayAdditional
+                                    row.AdditionalPrinciple = PayAdditional
                                 End If
                             Else
-                                component.AdditionalPrinciple = PayAdditional
+                                row.AdditionalPrinciple = PayAdditional
                             End If
                             ' Stopping here keeps the amount from reaching any later month.
                             Exit For
                         End If
-                    ElseIf thirdDate.Date = component.PaymentDate.Date Then
-                        If (component.AdditionalPrinciple > 0) Then
+                    ElseIf chosenDate.Date = row.PaymentDate.Date Then
+                        If (row.AdditionalPrinciple > 0) Then
 
                             Dim result = AllFunction.Message()
                             If result = True Then
-                                component.AdditionalPrinciple = PayAdditional
+                                row.AdditionalPrinciple = PayAdditional
                             End If
                         Else
-                            component.AdditionalPrinciple = PayAdditional
+                            row.AdditionalPrinciple = PayAdditional
                         End If
                         Exit For
-                    ElseIf thirdDate.Date > component.PaymentDate.Date AndAlso counter < YearOfEstimate.Count Then
+                    ElseIf chosenDate.Date > row.PaymentDate.Date AndAlso counter < YearOfEstimate.Count Then
                         ' The date falls after this payment and before the next one, so the next
                         ' payment takes the amount.
-                        If thirdDate.Date < YearOfEstimate(counter).PaymentDate.Date Then
+                        If chosenDate.Date < YearOfEstimate(counter).PaymentDate.Date Then
                             If YearOfEstimate(counter).AdditionalPrinciple > 0 Then
 
                                 Dim result = AllFunction.Message()
@@ -329,8 +329,8 @@ Partial Public Class HomeBudgetUserControl
         ' The total is rebuilt from the whole list, so removed rows drop out without separate
         ' subtraction.
         TotalLivingExpense = 0
-        For Each list As BuyResidentialExpense In BuyResidentialExpense
-            TotalLivingExpense += list.Amount
+        For Each expense As BuyResidentialExpense In BuyResidentialExpense
+            TotalLivingExpense += expense.Amount
         Next
         ' The shown expense adds the fixed monthly costs and Principle to the listed expenses. For
         ' example, 500 + 200 tax + 50 other + 100 insurance + 1,200 gives 2,050.00.
@@ -361,8 +361,8 @@ Partial Public Class HomeBudgetUserControl
         ' Income is summed again from the full list on each change, so edited amounts are never
         ' counted twice.
         TotalIncome = 0
-        For Each list As BuyResidentialExpense In IncomeList
-            TotalIncome += list.Amount
+        For Each income As BuyResidentialExpense In IncomeList
+            TotalIncome += income.Amount
         Next
         txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
     End Sub
@@ -377,8 +377,8 @@ Partial Public Class HomeBudgetUserControl
 
     Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         TotalIncome = 0
-        For Each list As BuyResidentialExpense In IncomeList
-            TotalIncome += list.Amount
+        For Each income As BuyResidentialExpense In IncomeList
+            TotalIncome += income.Amount
         Next
         txtTotalNetIncome.Text = FormatNumber(TotalIncome, 2)
     End Sub

@@ -8,18 +8,18 @@ Module ModRegister
         Dim classRoot As RegistryKey
         Dim classType As RegistryKey
         Dim exeKey As RegistryKey
-        Dim temp As RegistryKey
+        Dim extensionKey As RegistryKey
 
         If extension.Substring(0, 1) <> "." Then extension = "." & extension
-        temp = Nothing
+        extensionKey = Nothing
         classType = Nothing
         exeKey = Nothing
 
         Try
             ' This create new key 'New Entry For extension'
 
-            temp = Registry.ClassesRoot.CreateSubKey(extension)
-            temp.SetValue("", className)
+            extensionKey = Registry.ClassesRoot.CreateSubKey(extension)
+            extensionKey.SetValue("", className)
 
             'This create key 'New Entry For Description of extension'
 
@@ -34,7 +34,7 @@ Module ModRegister
             Return False
 
         Finally
-            If Not temp Is Nothing Then temp.Close()
+            If Not extensionKey Is Nothing Then extensionKey.Close()
             If Not classType Is Nothing Then classType.Close()
             If Not exeKey Is Nothing Then exeKey.Close()
         End Try
