@@ -182,8 +182,6 @@ Public Class BuyResidential
         Dim DownPayment As String
         Dim savedSheet As HomeResidentialData
         For i = 0 To userControl.Count - 1
-            savedSheet = New HomeResidentialData
-
             If userControl(i).comboxDownpayment.Text = "Amount" Then
                 DownPayment = "Amount"
             Else
@@ -271,8 +269,7 @@ Public Class BuyResidential
 
     Private Sub CustomerAlert()
         Try
-            Dim Message As String = ""
-            Message = ReadOnlineTextFile("http://www.homesoftware.example/FreeSoftware.txt")
+            Dim Message As String = ReadOnlineTextFile("http://www.homesoftware.example/FreeSoftware.txt")
             If Message <> "" Then
                 lbads.Visible = True
                 lbads.Text = Message
@@ -347,7 +344,6 @@ Public Class BuyResidential
         If Not File.Exists(sFilePath) Then
             Exit Sub
         End If
-        Hcalculator = New HomeCalculator
         Hcalculator = Projectserializer.Deserialize(sFilePath)
 
     End Sub

@@ -203,8 +203,7 @@ Partial Public Class HomeBudgetUserControl
 
                                 ' A month that already has an extra amount is replaced only when
                                 ' AllFunction.Message() returns True.
-                                Dim result = AllFunction.Message()
-                                If result = True Then
+                                If AllFunction.Message() Then
                                     row.AdditionalPrinciple = PayAdditional
                                 End If
                             Else
@@ -216,8 +215,7 @@ Partial Public Class HomeBudgetUserControl
                     ElseIf chosenDate.Date = row.PaymentDate.Date Then
                         If (row.AdditionalPrinciple > 0) Then
 
-                            Dim result = AllFunction.Message()
-                            If result = True Then
+                            If AllFunction.Message() Then
                                 row.AdditionalPrinciple = PayAdditional
                             End If
                         Else
@@ -230,8 +228,7 @@ Partial Public Class HomeBudgetUserControl
                         If chosenDate.Date < YearOfEstimate(counter).PaymentDate.Date Then
                             If YearOfEstimate(counter).AdditionalPrinciple > 0 Then
 
-                                Dim result = AllFunction.Message()
-                                If result = True Then
+                                If AllFunction.Message() Then
                                     YearOfEstimate(counter).AdditionalPrinciple = PayAdditional
                                 End If
                             Else

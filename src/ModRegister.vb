@@ -5,7 +5,6 @@ Module ModRegister
     'Called to create a File Association based on the parameters
     Public Function CreateFileAssociation(ByVal extension As String, ByVal className As String, ByVal description As String, ByVal exeProgram As String) As Boolean
 
-        Dim classRoot As RegistryKey
         Dim classType As RegistryKey
         Dim exeKey As RegistryKey
         Dim extensionKey As RegistryKey
