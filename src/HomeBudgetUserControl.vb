@@ -321,7 +321,7 @@ Partial Public Class HomeBudgetUserControl
     Private Sub comboxDownpayment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboxDownpayment.SelectedIndexChanged
         txtLoanToValue.Text = ""
     End Sub
-#Region "datagird"
+#Region "datagrid"
     Private Sub LivingExpenseDatagridview_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles LivingExpenseDatagridview.RowsRemoved
         ' The total is rebuilt from the whole list, so removed rows drop out without separate
         ' subtraction.
